@@ -56,10 +56,15 @@ Public Class ExecBas
         CurVBProj.VBComponents.Remove(vbCom)
         Return 0
 
-' Falls through to error_proc so the failure is still reported.
+' Falls through to error_proc so the failure is still reported. On Error clears Err, so its number
+' and description are kept across it.
 final_proc:
+        Dim finalNumber As Integer = Err.Number
+        Dim finalDescription As String = Err.Description
         On Error Resume Next
         CurVBProj.VBComponents.Remove(vbCom)
+        Err.Number = finalNumber
+        Err.Description = finalDescription
 
 error_proc:
         MsgBox("状态:" & funName & ",执行失败(错误号:" & Err.Number & "): " & Err.Description)

@@ -214,6 +214,19 @@ Public Class Form_Action
         '右键菜单出现
         Me.cmCond.Show(Cursor.Position.X, Cursor.Position.Y)
     End Sub
+    ''' <summary>
+    '''     右键删除lv_second的一个设置，"add"的占位行不删除
+    ''' </summary>
+    ''' <param name="sender"></param>
+    ''' <param name="e"></param>
+    ''' <remarks></remarks>
+    Private Sub 删除ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 删除ToolStripMenuItem.Click
+        If Me.lv_second.SelectedItems.Count = 1 Then
+            If Me.lv_second.SelectedItems(0).Name <> "add" Then
+                Me.lv_second.SelectedItems(0).Remove()
+            End If
+        End If
+    End Sub
 #End Region
 #Region "   对Combo的键盘检查   "
     ''' <summary>
