@@ -68,6 +68,7 @@ Module BackupSheet
         Dim sheet_index As Long
         Dim CurWs As Excel.Worksheet
         Dim i As Object
+        Dim bSettingSaved As Boolean = False
 
         ' Cleared first so a failed store does not leave undo_proc pointing at an older target.
         m_CurFileName = ""
@@ -84,6 +85,7 @@ Module BackupSheet
         ' Suppresses Excel's delete confirmation prompt.
         OpExcel.Instance.GetXlApp.DisplayAlerts = False
         SaveSetDefaultSetting()
+        bSettingSaved = True
 
         For i = CurWb.Worksheets.Count To 1 Step -1
             If CurWb.Worksheets.Item(i).name = m_BackupSheetName Then
@@ -93,13 +95,14 @@ Module BackupSheet
             End If
         Next i
 
+        ' Index counts chart sheets too, so the copy is found in Sheets, not in Worksheets.
         sheet_index = CurWs.Index
         ' The copy lands right after the source. For example, a sheet at index 3 gives a copy at
         ' index 4.
         CurWs.Copy(after:=CurWs)
         ' A very hidden sheet cannot be unhidden from Excel's own menus.
-        CurWb.Worksheets.Item(sheet_index + 1).Visible = Excel.XlSheetVisibility.xlSheetVeryHidden
-        CurWb.Worksheets.Item(sheet_index + 1).name = m_BackupSheetName
+        CurWb.Sheets.Item(sheet_index + 1).Visible = Excel.XlSheetVisibility.xlSheetVeryHidden
+        CurWb.Sheets.Item(sheet_index + 1).name = m_BackupSheetName
         ' Copy activates the new sheet, so focus goes back to the original.
         CurWs.Activate()
 
@@ -116,11 +119,15 @@ Module BackupSheet
 
 error_proc:
         PR("err:" & Err.Description)
+        ' The error is let go first: inside an active handler, Resume Next would not catch the
+        ' next one.
+        On Error GoTo -1
         On Error Resume Next
         m_bBakSaved = False
         CurWs.Activate()
         OpExcel.Instance.GetXlApp.DisplayAlerts = True
-        ResetDefaultSetting()
+        ' Only settings that were saved are put back; a failure before the save keeps Excel's own.
+        If bSettingSaved Then ResetDefaultSetting()
     End Function
 
     Public Sub undo_proc()

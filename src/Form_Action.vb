@@ -208,6 +208,7 @@ Public Class Form_Action
                     Me.lv_second.Items.Add(vba, cmd, "")
                     Me.lv_second.Items.Add("add", "点击添加", "")
                 End If
+                frt.Dispose()
                 Return
             End If
         End If
@@ -647,6 +648,7 @@ label:
             Me.UcMulCal1.m_value = frm.m_Vba
 
         End If
+        frm.Dispose()
     End Sub
 
     

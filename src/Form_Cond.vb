@@ -613,6 +613,7 @@ GingBack99:
             UcMulCal1.tbudf1.Text = frm.m_Code
             UcMulCal1.m_value = frm.m_Vba
         End If
+        frm.Dispose()
     End Sub
 
     Private Sub RefreshTabPage2()
@@ -643,6 +644,7 @@ GingBack99:
             UcMulCal2.tbudf1.Text = frm.m_Code
             UcMulCal2.m_value = frm.m_Vba
         End If
+        frm.Dispose()
     End Sub
 
     Private Sub lk2_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lk2.LinkClicked

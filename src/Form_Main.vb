@@ -165,6 +165,7 @@ Public Class Form_Main
 
 
                 End If
+                form.Dispose()
             Else
                 cmCond.Show(Cursor.Position.X, Cursor.Position.Y)
             End If
@@ -192,6 +193,7 @@ Public Class Form_Main
                     ListView2.Items.Add(ItemAddKey, ItemAddStr, "")
                     ListView2.Columns.Item(0).Width = -1
                 End If
+                form.Dispose()
             Else
                 cmAction.Show(Cursor.Position.X, Cursor.Position.Y)
             End If
@@ -217,6 +219,7 @@ Public Class Form_Main
                     ListView3.Items.Add(ItemAddKey, ItemAddStr, "")
                     ListView3.Columns.Item(0).Width = -1
                 End If
+                form.Dispose()
             Else
                 cmAction.Show(Cursor.Position.X, Cursor.Position.Y)
             End If
@@ -281,9 +284,15 @@ Public Class Form_Main
         ' The file sits in the program folder and is overwritten on every run. It uses the system
         ' default ANSI code page.
         Dim CurModuleFullPath As String = System.IO.Path.Combine(System.AppDomain.CurrentDomain.BaseDirectory(), "IxdetoTmp.txt")
+        Err.Clear()
         Using CurModule As StreamWriter = New StreamWriter(CurModuleFullPath, False, System.Text.Encoding.Default)
             CurModule.Write(vbastr)
         End Using
+        ' A file that could not be written is not run: it is missing or holds an earlier rule.
+        If Err.Number <> 0 Then
+            MsgBox("写入文件失败(错误号:" & Err.Number & "): " & Err.Description)
+            Exit Sub
+        End If
         ' Only a return value of 0 shows the completion message.
         If ExecBas.ExecMacroFun(CurModuleFullPath, "IxdetoMain", "Ixdeto_Main") = 0 Then
             MsgBox("运行完成！")

@@ -44,8 +44,9 @@ Public Class OpExcel
     End Function
     Public Function AttachExcel() As Boolean
         On Error Resume Next
-        ' Cleared first so that a failed attach leaves m_xlApp as Nothing.
+        ' Cleared first so that a failed attach leaves m_xlApp as Nothing and m_isConnect False.
         m_xlApp = Nothing
+        m_isConnect = False
         ' With no path, GetObject binds to an Excel that is already running. Under On Error Resume
         ' Next a failure leaves temp_app as Nothing, TypeName gives "Nothing", and the check below
         ' returns False.
@@ -65,11 +66,11 @@ Public Class OpExcel
     Public Function GetExcelRange(ByRef r As Excel.Range, ByRef errMsg As String, ByVal form As Form, Optional ByVal prompt As String = "请在Excel表格中选取单元格", Optional ByVal title As String = "请在Excel表格中选取单元格") As Boolean
         On Error Resume Next
         errMsg = ""
-        If m_xlApp Is Nothing Then
-            If Not AttachExcel() Then
-                errMsg = "请先打开Excel文件！"
-                Return False
-            End If
+        ' Attached anew on every pick, so an Excel that was closed since is not used, and one
+        ' opened again is found.
+        If Not AttachExcel() Then
+            errMsg = "请先打开Excel文件！"
+            Return False
         End If
 
         If Not (form Is Nothing) Then

@@ -1,6 +1,7 @@
 ' Stand-in for Microsoft Excel, the host program that Ixdeto drives and that can't be had here.
-' It keeps its workbooks in memory (cell values, colours and merges) with the members that
-' Ixdeto calls. A VBA module imported into a workbook is kept as text and never executed.
+' It keeps its workbooks in memory (worksheets and chart sheets, cell values, colours and merges)
+' with the members that Ixdeto calls. A VBA module imported into a workbook is kept as text and
+' never executed.
 Imports System.Drawing
 Imports System.Text.RegularExpressions
 Imports Forms = System.Windows.Forms
@@ -107,7 +108,12 @@ Namespace Microsoft.Office.Interop.Excel
             Return Running
         End Function
 
+        ''' <summary>
+        ''' Closes the workbooks and ends this Excel.
+        ''' </summary>
         Public Sub Quit()
+            Workbooks.Clear()
+            ActiveWorkbook = Nothing
             If Running Is Me Then Running = Nothing
         End Sub
 
@@ -207,17 +213,32 @@ Namespace Microsoft.Office.Interop.Excel
         Public ReadOnly Property Application As Application
         Public ReadOnly Property Name As String
         Public ReadOnly Property Path As String
-        Public ReadOnly Property Worksheets As New Sheets
+        ''' <summary>
+        ''' All the sheets, worksheets and chart sheets, in their order.
+        ''' </summary>
+        Public ReadOnly Property Sheets As New Sheets
+        Public ReadOnly Property Charts As New Charts(Me)
         Public ReadOnly Property VBProject As New Vbe.Interop.VBProject
-        Public Property ActiveSheet As Worksheet
+        Public Property ActiveSheet As Object
 
         Friend Sub New(ByVal app As Application, ByVal name As String, ByVal path As String)
             Application = app
             Me.Name = name
             Me.Path = path
             ActiveSheet = New Worksheet(Me, "Sheet1")
-            Worksheets.List.Add(ActiveSheet)
+            Sheets.List.Add(ActiveSheet)
         End Sub
+
+        ''' <summary>
+        ''' The worksheets among Sheets, chart sheets left out.
+        ''' </summary>
+        Public ReadOnly Property Worksheets As Sheets
+            Get
+                Dim ws As New Sheets
+                ws.List.AddRange(Sheets.List.OfType(Of Worksheet))
+                Return ws
+            End Get
+        End Property
 
         Public Sub Activate()
             Application.ActiveWorkbook = Me
@@ -240,7 +261,7 @@ Namespace Microsoft.Office.Interop.Excel
     Public Class Sheets
         Implements IEnumerable
 
-        Friend ReadOnly List As New List(Of Worksheet)
+        Friend ReadOnly List As New List(Of Object)
 
         Public ReadOnly Property Count As Integer
             Get
@@ -254,7 +275,7 @@ Namespace Microsoft.Office.Interop.Excel
         Default Public ReadOnly Property Item(ByVal Index As Object) As Object
             Get
                 If TypeOf Index Is String Then
-                    Dim ws As Worksheet = Find(CStr(Index))
+                    Dim ws As Object = Find(CStr(Index))
                     If ws Is Nothing Then Err.Raise(9)
                     Return ws
                 End If
@@ -262,12 +283,37 @@ Namespace Microsoft.Office.Interop.Excel
             End Get
         End Property
 
-        Friend Function Find(ByVal name As String) As Worksheet
-            Return List.Find(Function(w) w.Name.Equals(name, StringComparison.OrdinalIgnoreCase))
+        Friend Function Find(ByVal name As String) As Object
+            Return List.Find(Function(w) CStr(w.Name).Equals(name, StringComparison.OrdinalIgnoreCase))
         End Function
 
         Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
             Return List.ToArray.GetEnumerator
+        End Function
+    End Class
+
+    ''' <summary>
+    ''' A chart sheet; the stand-in draws no chart.
+    ''' </summary>
+    Public Class Chart
+        Public Property Name As String
+    End Class
+
+    Public Class Charts
+        Private ReadOnly m_wb As Workbook
+
+        Friend Sub New(ByVal wb As Workbook)
+            m_wb = wb
+        End Sub
+
+        ''' <summary>
+        ''' Adds a chart sheet before the active sheet and makes it active, as Excel does.
+        ''' </summary>
+        Public Function Add() As Chart
+            Dim ch As New Chart With {.Name = "Chart" & (m_wb.Sheets.Count - m_wb.Worksheets.Count + 1)}
+            m_wb.Sheets.List.Insert(m_wb.Sheets.List.IndexOf(m_wb.ActiveSheet), ch)
+            m_wb.ActiveSheet = ch
+            Return ch
         End Function
     End Class
 
@@ -291,7 +337,7 @@ Namespace Microsoft.Office.Interop.Excel
 
         Public ReadOnly Property Index As Integer
             Get
-                Return Parent.Worksheets.List.IndexOf(Me) + 1
+                Return Parent.Sheets.List.IndexOf(Me) + 1
             End Get
         End Property
 
@@ -340,7 +386,7 @@ Namespace Microsoft.Office.Interop.Excel
         End Sub
 
         Public Sub Delete()
-            Parent.Worksheets.List.Remove(Me)
+            Parent.Sheets.List.Remove(Me)
             If Parent.ActiveSheet Is Me Then
                 Parent.ActiveSheet = Parent.Worksheets.List.Find(Function(w) w.Visible = XlSheetVisibility.xlSheetVisible)
             End If
@@ -352,7 +398,7 @@ Namespace Microsoft.Office.Interop.Excel
         ''' </summary>
         Public Sub Copy(Optional ByVal Before As Object = Nothing, Optional ByVal After As Object = Nothing)
             Dim n As Integer = 2
-            While Parent.Worksheets.Find(Name & " (" & n & ")") IsNot Nothing
+            While Parent.Sheets.Find(Name & " (" & n & ")") IsNot Nothing
                 n += 1
             End While
             Dim ws As New Worksheet(Parent, Name & " (" & n & ")")
@@ -362,7 +408,7 @@ Namespace Microsoft.Office.Interop.Excel
             For Each m As Range In Merges
                 ws.Merges.Add(New Range(ws, m.Row, m.Column, m.LastRow, m.LastColumn))
             Next
-            Dim list As List(Of Worksheet) = Parent.Worksheets.List
+            Dim list As List(Of Object) = Parent.Sheets.List
             If After IsNot Nothing Then
                 list.Insert(list.IndexOf(After) + 1, ws)
             ElseIf Before IsNot Nothing Then

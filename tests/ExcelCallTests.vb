@@ -97,6 +97,23 @@ Public Class ExcelCallTests
     End Sub
 
     <Fact>
+    Public Sub ChartSheetsNeitherMoveTheBackupNorLeaveExcelPaused()
+        Dim wb As Excel.Workbook = StartExcel()
+        Dim ws As Excel.Worksheet = wb.ActiveSheet
+        wb.Application.ScreenUpdating = False
+        BackupSheet.do_store(wb)
+        wb.Application.ScreenUpdating = True
+        wb.Charts.Add()
+        BackupSheet.do_store(wb)
+        Assert.True(wb.Application.ScreenUpdating)
+
+        ws.Activate()
+        BackupSheet.do_store(wb)
+        Assert.Equal({"Sheet1", BackupSheet.m_BackupSheetName}, wb.Worksheets.Cast(Of Excel.Worksheet).Select(Function(w) w.Name))
+        Assert.Equal(Excel.XlSheetVisibility.xlSheetVeryHidden, wb.Worksheets(2).Visible)
+    End Sub
+
+    <Fact>
     Public Sub BackupIsClearedOnRequestAndWhenTheWorkbookIsSavedOrClosed()
         Dim wb As Excel.Workbook = StartExcel()
         Dim events As New BooksEvent(wb.Application)

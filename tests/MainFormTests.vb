@@ -34,12 +34,16 @@ Public Class MainFormTests
     <Fact>
     Public Sub RangeButtonWithoutExcelAsksToOpenExcel()
         StartExcel().Application.Quit()
-        OpExcel.Instance.AttachExcel()
         Dim main As Form_Main = StartProgram()
+        Excel.Application.NextTypedAnswer = "A1"
         Reply(Msg())
         Click(main.Button2)
         Assert.Equal({"请先打开Excel文件！"}, Messages)
         Assert.Equal("", main.TextBox1.Text)
+
+        Excel.Application.Start(IO.Path.Combine(IO.Path.GetTempPath, "Book3.xlsx"))
+        Click(main.Button2)
+        Assert.Equal("[Book3.xlsx]Sheet1!A1", main.TextBox1.Text)
         main.Close()
     End Sub
 
@@ -128,7 +132,8 @@ Public Class MainFormTests
         Click(main.Button1)
         Assert.Equal({"运行完成！"}, Messages)
 
-        Dim code As String = IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "IxdetoTmp.txt"), Text.Encoding.Default)
+        Dim file As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "IxdetoTmp.txt")
+        Dim code As String = IO.File.ReadAllText(file, Text.Encoding.Default)
         Assert.StartsWith("Sub Ixdeto_Main()", code)
         Assert.Contains("Set TotalRange = Workbooks(""Book1.xlsx"").Worksheets(""Sheet1"").Range(""B2:D6"")" & vbCrLf, code)
         Assert.Contains("For Each CurRange In TotalRange" & vbCrLf &
@@ -137,6 +142,17 @@ Public Class MainFormTests
                         "CurRange.EntireRow.Delete xlShiftUp " & vbCrLf & vbCrLf & "End If" & vbCrLf & "Next", code)
         Assert.Contains(ulityRange.IxdetoFuns(), code)
         Assert.Empty(wb.VBProject.VBComponents)
+
+        ' A module file that can't be written is not run.
+        IO.File.Delete(file)
+        IO.Directory.CreateDirectory(file)
+        Try
+            Reply(Msg())
+            Click(main.Button1)
+        Finally
+            IO.Directory.Delete(file)
+        End Try
+        Assert.StartsWith("写入文件失败(错误号:", Messages.Single)
         main.Close()
     End Sub
 
