@@ -1,5 +1,4 @@
 Imports Microsoft.Office.Interop
-Imports System.Runtime.InteropServices
 
 ''' <summary>
 ''' Keeps one hidden copy of a worksheet per workbook so the last change to that sheet can be
@@ -27,7 +26,6 @@ Module BackupSheet
 
     Public Sub Backup_Init()
         m_bLoadedUndoFile = False
-        g_EnableUndo = False
         g_EnableUndo = True
     End Sub
 

@@ -45,7 +45,7 @@ Public Class ExecBas
         ' reported through error_proc.
         CurVBProj = OpExcel.Instance.GetXlApp.ActiveWorkbook.VBProject
         ' Clears the name first so the imported module can be renamed to basName.
-        If True = VBComponentExists(CurVBProj, basName) Then
+        If VBComponentExists(CurVBProj, basName) Then
             VBComponentRemove(CurVBProj, basName)
         End If
         vbCom = CurVBProj.VBComponents.Import(filePath)

@@ -95,7 +95,7 @@ Public Class Form_Action
                 cmb.Items.Add(v)
             Next
             ' The handler is attached after filling, so adding items does not start a pick.
-            AddHandler (cmb).SelectedIndexChanged, AddressOf ComboBox_SelectedIndexChanged_Line
+            AddHandler cmb.SelectedIndexChanged, AddressOf ComboBox_SelectedIndexChanged_Line
         Next
     End Sub
 #End Region
@@ -123,7 +123,7 @@ Public Class Form_Action
             If cmb.Items.Contains("此单元格") Then
                 cmb.Text = "此单元格"
             End If
-            AddHandler (cmb).SelectedIndexChanged, AddressOf ComboBox_SelectedIndexChanged
+            AddHandler cmb.SelectedIndexChanged, AddressOf ComboBox_SelectedIndexChanged
         Next
     End Sub
 #End Region
@@ -137,7 +137,7 @@ Public Class Form_Action
             For Each v In rangeArr
                 cmb.Items.Add(v)
             Next
-            AddHandler (cmb).SelectedIndexChanged, AddressOf ComboBox_SelectedIndexChanged
+            AddHandler cmb.SelectedIndexChanged, AddressOf ComboBox_SelectedIndexChanged
         Next
     End Sub
 #Region "   左边选择Listview 的SelectedIndexChanged   "
@@ -485,8 +485,7 @@ label:
         Dim c1, c2 As String
         Dim complexFlag As Boolean
         c1 = cmbo1.Text.Trim()
-        c2 = cmbs1.Text.Trim()
-        ' The visibility of UcMulCal1 selects the mode, and the value read just above is replaced.
+        ' The visibility of UcMulCal1 selects the mode.
         complexFlag = UcMulCal1.Visible
 
         If complexFlag Then
@@ -620,12 +619,12 @@ label:
             cmbs1.Visible = False
             ' The visible control moves to the other's position, so the value box always appears
             ' in the same spot.
-            UcMulCal1.Location = New Point(cmbs1.Location)
+            UcMulCal1.Location = cmbs1.Location
             Me.Label4.Text = "高级表达式：支持+-*/运算"
             Me.lk_udf1.Text = "进入普通表达式"
         Else
             cmbs1.Visible = True
-            cmbs1.Location = New Point(UcMulCal1.Location)
+            cmbs1.Location = UcMulCal1.Location
             Me.Label4.Text = "可输入数字。下拉还有其他选项"
             Me.lk_udf1.Text = "进入高级表达式"
         End If
@@ -637,12 +636,7 @@ label:
     End Sub
     Private Sub UcMulCal1_ChSelected(ByVal sender As Object, ByVal e As System.EventArgs) Handles UcMulCal1.ChSelected
         Dim frm As New Form_InputValue()
-
-        If Me.UcMulCal1.m_value = "" Then
-            frm.InitAllow(3)
-        Else
-            frm.InitAllow(3)
-        End If
+        frm.InitAllow(3)
         If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Me.UcMulCal1.tbudf1.Text = frm.m_Code
             Me.UcMulCal1.m_value = frm.m_Vba
@@ -659,7 +653,6 @@ label:
         Dim rg As Excel.Range = Nothing
         Dim vba As String = ""
 
-        Dim cl As Color
         '这一段主要是检验，当新建Rage得不到时候(即Rage=Nho)，输出错误值
         OpExcel.Instance.GetExcelRange(rg, vba, Me, _
                                                 "选择要提取背景颜色的单元格(一个单元格)", "在Excel中选择要提取背景颜色的单元格")
@@ -679,7 +672,6 @@ label:
         Dim rg As Excel.Range = Nothing
         Dim vba As String = ""
 
-        Dim cl As Color
         '这一段主要是检验，当新建Rage得不到时候(即Rage=Nho)，输出错误值
         OpExcel.Instance.GetExcelRange(rg, vba, Me, _
                                                 "选择要提取字体颜色的单元格(一个单元格)", "在Excel中选择要提取字体颜色的单元格")

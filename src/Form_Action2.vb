@@ -117,9 +117,6 @@ Abort:
 
         If txtColumn = "" Or txtCellRange = "" Then Return False
 
-
-        If txtColumn = "" Or txtCellRange = "" Then Return False
-
         ' The leading dots need an enclosing With block. For column C this yields
         ' .Worksheet.Range("C" & .Row).Value = followed by the value expression.
         m_Vba = ".Worksheet.Range(" & _

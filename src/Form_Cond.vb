@@ -269,7 +269,6 @@ GingBack99:
         Dim rng As String, right As String, jj As String
         rng = cmbo1.Text.Trim
         jj = cmbj1.Text.Trim
-        right = cmbs1.Text.Trim
 
         If UcMulCal1.Visible Then
             right = UcMulCal1.tbudf1.Text.Trim
@@ -318,7 +317,6 @@ GingBack99:
         Dim rng As String, rigth As String, jj As String
         rng = cmbo2.Text.Trim
         jj = cmbj2.Text.Trim
-        rigth = cmbs2.Text.Trim
 
         If UcMulCal2.Visible Then
             rigth = UcMulCal2.tbudf1.Text.Trim
@@ -602,11 +600,7 @@ GingBack99:
 
     Private Sub UcMulCal1_ChSelected(sender As Object, e As System.EventArgs) Handles UcMulCal1.ChSelected
         Dim frm As New Form_InputValue
-        If UcMulCal1.m_value = "" Then
-            frm.InitAllow(1)
-        Else
-            frm.InitAllow(1)
-        End If
+        frm.InitAllow(1)
 
         ' frm.m_Code goes to the visible box and frm.m_Vba goes to m_value. DoGen1 uses both.
         If frm.ShowDialog = DialogResult.OK Then
@@ -633,11 +627,7 @@ GingBack99:
 
     Private Sub UcMulCal2_ChSelected(sender As Object, e As System.EventArgs) Handles UcMulCal2.ChSelected
         Dim frm As New Form_InputValue
-        If UcMulCal2.m_value = "" Then
-            frm.InitAllow(2)
-        Else
-            frm.InitAllow(2)
-        End If
+        frm.InitAllow(2)
 
         ' Same as tab 1: the display text and the VBA value are stored together.
         If frm.ShowDialog = DialogResult.OK Then

@@ -1,12 +1,5 @@
-Imports System.Text
-Imports System.Runtime.InteropServices
-Imports Microsoft.Office.Core
-
-
 Imports System.IO
-Imports VBIDE = Microsoft.VBE.Interop
 Imports Excel = Microsoft.Office.Interop.Excel
-Imports Office = Microsoft.Office.Core
 
 
 ''' <summary>

@@ -51,7 +51,6 @@ Public Class OpExcel
         ' Next a failure leaves temp_app as Nothing, TypeName gives "Nothing", and the check below
         ' returns False.
         Dim temp_app As Excel.Application = CType(GetObject(, "Excel.Application"), Excel.Application)
-        Dim stringType As String = TypeName(temp_app)
         If TypeName(temp_app) = "Application" Then
             m_xlApp = temp_app
             m_isConnect = True
