@@ -263,7 +263,7 @@ Public Class Form_Action
         Dim v, selv, vTmp As String
         selv = cmb.Text.Trim()
         vTmp = ""
-        Dim vba As String
+        Dim errMsg As String
         Dim rg As Excel.Range
         '判断选择的选项是不是默认的选项之一
         For Each v In lineArr
@@ -279,8 +279,8 @@ Public Class Form_Action
         Select Case selv
             Case "指定单元格下方的首个空白单元格所在行"
                 rg = Nothing
-                vba = ""
-                OpExcel.Instance.GetExcelRange(rg, vba, Me, _
+                errMsg = ""
+                OpExcel.Instance.GetExcelRange(rg, errMsg, Me, _
                                                "请在Excel表格中选取单元格", "请在Excel表格中选取单元格")
                 If Not rg Is Nothing Then
                     ' This text is what DoGen later passes to ulityRange to build the VBA, so the
@@ -290,41 +290,41 @@ Public Class Form_Action
                     cmb.Items.Add(vTmp)
                     cmb.Text = vTmp
                 Else
-                    MsgBox(vba)
-                    GoTo label
+                    MsgBox(errMsg)
+                    GoTo Abort
                 End If
 
             Case "指定单元格下方的首个空白行"
                 rg = Nothing
-                vba = ""
-                OpExcel.Instance.GetExcelRange(rg, vba, Me, _
+                errMsg = ""
+                OpExcel.Instance.GetExcelRange(rg, errMsg, Me, _
                                                "请在Excel表格中选取单元格", "请在Excel表格中选取单元格")
                 If Not rg Is Nothing Then
                     vTmp = "指定单元格" + ulityRange.GenTargetRangeStr(rg) + "下方的首个空白行"
                     cmb.Items.Add(vTmp)
                     cmb.Text = vTmp
                 Else
-                    MsgBox(vba)
-                    GoTo label
+                    MsgBox(errMsg)
+                    GoTo Abort
                 End If
 
             Case "指定表格的最后一个空白行"
                 rg = Nothing
-                vba = ""
-                OpExcel.Instance.GetExcelRange(rg, vba, Me, _
+                errMsg = ""
+                OpExcel.Instance.GetExcelRange(rg, errMsg, Me, _
                                                "在Excel中选择一个工作表(任意一个单元格)", "请在Excel表格中选取单元格")
                 If Not rg Is Nothing Then
                     vTmp = "指定表格" + ulityRange.GenTargetSheetStr(rg) + "的最后一个空白行"
                     cmb.Items.Add(vTmp)
                     cmb.Text = vTmp
                 Else
-                    MsgBox(vba)
-                    GoTo label
+                    MsgBox(errMsg)
+                    GoTo Abort
                 End If
             Case "指定行"
                 rg = Nothing
-                vba = ""
-                OpExcel.Instance.GetExcelRange(rg, vba, Me, _
+                errMsg = ""
+                OpExcel.Instance.GetExcelRange(rg, errMsg, Me, _
                                "请在Excel表格中选取单元格", "请在Excel表格中选取单元格")
                 If Not rg Is Nothing Then
                     ' Only the first cell's whole row is kept. A multi-cell selection still names
@@ -334,14 +334,14 @@ Public Class Form_Action
                     cmb.Items.Add(vTmp)
                     cmb.Text = vTmp
                 Else
-                    MsgBox(vba)
-                    GoTo label
+                    MsgBox(errMsg)
+                    GoTo Abort
                 End If
             Case Else
-                GoTo label
+                GoTo Abort
         End Select
         Exit Sub
-label:
+Abort:
         ' An empty item is added once so that clearing the text leaves an entry to show. An empty
         ' text is what the DoGen functions treat as no choice and reject.
         If Not cmb.Items.Contains("") Then
@@ -364,7 +364,7 @@ label:
         Dim v, selv, vTmp As String
         selv = cmb.Text.Trim()
         vTmp = ""
-        Dim vba As String
+        Dim errMsg As String
         Dim rg As Excel.Range
         '判断选择的选项是不是默认的选项之一
         For Each v In rangeArr
@@ -383,29 +383,29 @@ label:
                 Exit Sub
             Case "指定单元格"
                 rg = Nothing
-                vba = ""
-                OpExcel.Instance.GetExcelRange(rg, vba, Me, _
+                errMsg = ""
+                OpExcel.Instance.GetExcelRange(rg, errMsg, Me, _
                                                "请在Excel表格中选取单元格", "请在Excel表格中选取单元格")
                 If Not rg Is Nothing Then
                     vTmp = "指定单元格" + ulityRange.GenTargetRangeStr(rg)
                     cmb.Items.Add(vTmp)
                     cmb.Text = vTmp
                 Else
-                    MsgBox(vba)
-                    GoTo label
+                    MsgBox(errMsg)
+                    GoTo Abort
                 End If
             Case "指定单元格下方的首个空白单元格"
                 rg = Nothing
-                vba = ""
-                OpExcel.Instance.GetExcelRange(rg, vba, Me, _
+                errMsg = ""
+                OpExcel.Instance.GetExcelRange(rg, errMsg, Me, _
                                                "请在Excel表格中选取单元格", "请在Excel表格中选取单元格")
                 If Not rg Is Nothing Then
                     vTmp = "指定单元格" + ulityRange.GenTargetRangeStr(rg) + "下方的首个空白单元格"
                     cmb.Items.Add(vTmp)
                     cmb.Text = vTmp
                 Else
-                    MsgBox(vba)
-                    GoTo label
+                    MsgBox(errMsg)
+                    GoTo Abort
                 End If
             Case Else
                 ' Cancel returns an empty string, which fails IsNumeric and clears the box.
@@ -416,11 +416,11 @@ label:
                     cmb.Items.Add(selv.Replace("N", vTmp))
                     cmb.Text = selv.Replace("N", vTmp)
                 Else
-                    GoTo label
+                    GoTo Abort
                 End If
         End Select
         Exit Sub
-label:
+Abort:
         If Not cmb.Items.Contains("") Then
             cmb.Items.Add("")
         End If
@@ -651,10 +651,10 @@ label:
     Private Sub lkp4_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lkp4.LinkClicked
         On Error Resume Next
         Dim rg As Excel.Range = Nothing
-        Dim vba As String = ""
+        Dim errMsg As String = ""
 
         '这一段主要是检验，当新建Rage得不到时候(即Rage=Nho)，输出错误值
-        OpExcel.Instance.GetExcelRange(rg, vba, Me, _
+        OpExcel.Instance.GetExcelRange(rg, errMsg, Me, _
                                                 "选择要提取背景颜色的单元格(一个单元格)", "在Excel中选择要提取背景颜色的单元格")
         If Not rg Is Nothing Then
             ' Only the top-left cell's colour is sampled.
@@ -664,23 +664,23 @@ label:
             ' lblColor_Click writes.
             Me.lblColorbk.Text = "颜色" & Comm.Color2Long(lblColorbk.BackColor)
         Else
-            MsgBox(vba)
+            MsgBox(errMsg)
         End If
     End Sub
     Private Sub lkp5_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lkp5.LinkClicked
         On Error Resume Next
         Dim rg As Excel.Range = Nothing
-        Dim vba As String = ""
+        Dim errMsg As String = ""
 
         '这一段主要是检验，当新建Rage得不到时候(即Rage=Nho)，输出错误值
-        OpExcel.Instance.GetExcelRange(rg, vba, Me, _
+        OpExcel.Instance.GetExcelRange(rg, errMsg, Me, _
                                                 "选择要提取字体颜色的单元格(一个单元格)", "在Excel中选择要提取字体颜色的单元格")
         If Not rg Is Nothing Then
             rg = rg.Cells(1, 1)
             Me.lblColorfont.BackColor = Comm.Long2Color(rg.Font.Color)
             Me.lblColorfont.Text = "颜色" & Comm.Color2Long(lblColorfont.BackColor)
         Else
-            MsgBox(vba)
+            MsgBox(errMsg)
         End If
     End Sub
 End Class

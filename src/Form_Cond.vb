@@ -169,28 +169,28 @@ Public Class Form_Cond
             Case "此单元格"
                 Exit Sub
             Case "指定单元格"
-                Dim wsTarget As Excel.Range = Nothing
+                Dim targetRange As Excel.Range = Nothing
                 Dim errMsg As String = ""
-                OpExcel.Instance.GetExcelRange(wsTarget, errMsg, Me, "请在Excel表格中选取单元格", "请在Excel表格中选取单元格")
-                If wsTarget IsNot Nothing Then
-                    inputContent = "指定单元格" & ulityRange.GenTargetRangeStr(wsTarget)
+                OpExcel.Instance.GetExcelRange(targetRange, errMsg, Me, "请在Excel表格中选取单元格", "请在Excel表格中选取单元格")
+                If targetRange IsNot Nothing Then
+                    inputContent = "指定单元格" & ulityRange.GenTargetRangeStr(targetRange)
                     cmb.Items.Add(inputContent)
                     cmb.Text = inputContent
                 Else
                     MsgBox(errMsg)
-                    GoTo GingBack99
+                    GoTo Abort
                 End If
             Case "指定单元格下方的首个空白单元格"
-                Dim wsTarget As Excel.Range = Nothing
+                Dim targetRange As Excel.Range = Nothing
                 Dim errMsg As String = ""
-                OpExcel.Instance.GetExcelRange(wsTarget, errMsg, Me, "请在Excel表格中选取单元格", "请在Excel表格中选取单元格")
-                If wsTarget IsNot Nothing Then
-                    inputContent = "指定单元格" & ulityRange.GenTargetRangeStr(wsTarget) & "下方的首个空白单元格"
+                OpExcel.Instance.GetExcelRange(targetRange, errMsg, Me, "请在Excel表格中选取单元格", "请在Excel表格中选取单元格")
+                If targetRange IsNot Nothing Then
+                    inputContent = "指定单元格" & ulityRange.GenTargetRangeStr(targetRange) & "下方的首个空白单元格"
                     cmb.Items.Add(inputContent)
                     cmb.Text = inputContent
                 Else
                     MsgBox(errMsg)
-                    GoTo GingBack99
+                    GoTo Abort
                 End If
             Case Else
                 ' Example: choosing the "left" entry and typing 3 turns N into 3 in the stored
@@ -201,13 +201,13 @@ Public Class Form_Cond
                     cmb.Items.Add(val.Replace("N", inputContent))
                     cmb.Text = val.Replace("N", inputContent)
                 Else
-                    GoTo GingBack99
+                    GoTo Abort
                 End If
         End Select
         Exit Sub
 ' Cancelling or invalid input blanks the box. A DropDownList box only shows text that exists as an
 ' item, so an empty item is added first. The blank text then makes DoGenN return False.
-GingBack99:
+Abort:
         If cmb.Items.Contains("") = False Then cmb.Items.Add("")
         cmb.Text = ""
     End Sub
@@ -314,17 +314,17 @@ GingBack99:
 
     Public Function DoGen2() As Boolean
         Dim vOper As String = ""
-        Dim rng As String, rigth As String, jj As String
+        Dim rng As String, right As String, jj As String
         rng = cmbo2.Text.Trim
         jj = cmbj2.Text.Trim
 
         If UcMulCal2.Visible Then
-            rigth = UcMulCal2.tbudf1.Text.Trim
+            right = UcMulCal2.tbudf1.Text.Trim
         Else
-            rigth = cmbs2.Text.Trim
+            right = cmbs2.Text.Trim
         End If
 
-        If rng = "" Or rigth = "" Or jj = "" Then Return False
+        If rng = "" Or right = "" Or jj = "" Then Return False
 
         Select Case jj
             Case "是"
@@ -336,8 +336,8 @@ GingBack99:
             m_Vba = GenCmbTextRangeVBA(rng, True) & vOper & " " & UcMulCal2.m_value
             m_Code = rng & jj & UcMulCal2.tbudf1.Text.Trim
         Else
-            m_Vba = GenCmbTextRangeVBA(rng, True) & vOper & " " & GenCmbTextRangeVBA(rigth, True)
-            m_Code = rng & jj & "字符串：" & rigth
+            m_Vba = GenCmbTextRangeVBA(rng, True) & vOper & " " & GenCmbTextRangeVBA(right, True)
+            m_Code = rng & jj & "字符串：" & right
         End If
 
         Return True
@@ -346,13 +346,13 @@ GingBack99:
 
     Public Function DoGen3() As Boolean
         Dim vOper As String = ""
-        Dim rng As String, rigth As String, jj As String
+        Dim rng As String, right As String, jj As String
         rng = cmbo3.Text.Trim
         jj = cmbj3.Text.Trim
 
-        rigth = cmbs3.Text.Trim
+        right = cmbs3.Text.Trim
 
-        If rng = "" Or rigth = "" Or jj = "" Then Return False
+        If rng = "" Or right = "" Or jj = "" Then Return False
 
         Select Case jj
             Case "含有"
@@ -363,8 +363,8 @@ GingBack99:
 
         ' Instr returns 0 when the text is absent. So ">0" means found and "<=0" means not found.
         ' Example: Instr("abc","b") is 2, which counts as found.
-        m_Vba = " Instr(" & GenCmbTextRangeVBA(rng, True) & " , " & GenCmbTextRangeVBA(rigth, True) & ") " & vOper
-        m_Code = rng & jj & "字符串：" & rigth
+        m_Vba = " Instr(" & GenCmbTextRangeVBA(rng, True) & " , " & GenCmbTextRangeVBA(right, True) & ") " & vOper
+        m_Code = rng & jj & "字符串：" & right
 
         Return True
     End Function
@@ -372,12 +372,12 @@ GingBack99:
     Public Function DoGen4() As Boolean
         Dim front As String = tb_front.Text.Trim
         Dim vOper As String = ""
-        Dim rng As String, rigth As String, jj As String
+        Dim rng As String, right As String, jj As String
         rng = cmbo4.Text.Trim
         jj = cmbj4.Text.Trim
-        rigth = cmbs4.Text.Trim
+        right = cmbs4.Text.Trim
 
-        If rng = "" Or rigth = "" Or jj = "" Then Return False
+        If rng = "" Or right = "" Or jj = "" Then Return False
 
         If front = "" Or IsNumeric(front) = False Then Return False
 
@@ -390,8 +390,8 @@ GingBack99:
 
         ' VBA Mid is 1-based, so 1 checks the first character. CType rounds non-integers to the
         ' nearest whole number, with halves going to even: "2.5" becomes 2 and "3.5" becomes 4.
-        m_Vba = " mid(" & GenCmbTextRangeVBA(rng, True) & "," & CType(front, Integer) & ", 1 ) " & vOper & " " & GenCmbTextRangeVBA(rigth, True)
-        m_Code = rng & "的第" & front & "个字符" & jj & "字符：" & rigth
+        m_Vba = " mid(" & GenCmbTextRangeVBA(rng, True) & "," & CType(front, Integer) & ", 1 ) " & vOper & " " & GenCmbTextRangeVBA(right, True)
+        m_Code = rng & "的第" & front & "个字符" & jj & "字符：" & right
 
         Return True
     End Function
@@ -399,12 +399,12 @@ GingBack99:
     Public Function DoGen5() As Boolean
         Dim prev As String = tb_prev.Text.Trim
         Dim vOper As String = ""
-        Dim rng As String, rigth As String, jj As String
+        Dim rng As String, right As String, jj As String
         rng = cmbo5.Text.Trim
         jj = cmbj5.Text.Trim
-        rigth = cmbs5.Text.Trim
+        right = cmbs5.Text.Trim
 
-        If rng = "" Or rigth = "" Or jj = "" Then Return False
+        If rng = "" Or right = "" Or jj = "" Then Return False
 
         If prev = "" Or IsNumeric(prev) = False Then Return False
 
@@ -416,23 +416,23 @@ GingBack99:
         End Select
 
         ' Left takes the first N characters. Example: Left("abcd",2) gives "ab".
-        m_Vba = " left(" & GenCmbTextRangeVBA(rng, True) & "," & CType(prev, Integer) & ") " & vOper & " " & GenCmbTextRangeVBA(rigth, True)
-        m_Code = rng & "的前" & prev & "个字符" & jj & "字符串：" & rigth
+        m_Vba = " left(" & GenCmbTextRangeVBA(rng, True) & "," & CType(prev, Integer) & ") " & vOper & " " & GenCmbTextRangeVBA(right, True)
+        m_Code = rng & "的前" & prev & "个字符" & jj & "字符串：" & right
 
         Return True
     End Function
 
     Public Function DoGen6() As Boolean
-        Dim tial As String = tb_tail.Text.Trim
+        Dim tail As String = tb_tail.Text.Trim
         Dim vOper As String = ""
-        Dim rng As String, rigth As String, jj As String
+        Dim rng As String, right As String, jj As String
         rng = cmbo6.Text.Trim
         jj = cmbj6.Text.Trim
-        rigth = cmbs6.Text.Trim
+        right = cmbs6.Text.Trim
 
-        If rng = "" Or rigth = "" Or jj = "" Then Return False
+        If rng = "" Or right = "" Or jj = "" Then Return False
 
-        If tial = "" Or IsNumeric(tial) = False Then Return False
+        If tail = "" Or IsNumeric(tail) = False Then Return False
 
         Select Case jj
             Case "是"
@@ -442,8 +442,8 @@ GingBack99:
         End Select
 
         ' Right takes the last N characters. Example: Right("abcd",2) gives "cd".
-        m_Vba = " right(" & GenCmbTextRangeVBA(rng, True) & "," & CType(tial, Integer) & ") " & vOper & " " & GenCmbTextRangeVBA(rigth, True)
-        m_Code = rng & "的后" & tial & "个字符" & jj & "字符串：" & rigth
+        m_Vba = " right(" & GenCmbTextRangeVBA(rng, True) & "," & CType(tail, Integer) & ") " & vOper & " " & GenCmbTextRangeVBA(right, True)
+        m_Code = rng & "的后" & tail & "个字符" & jj & "字符串：" & right
 
         Return True
     End Function

@@ -31,23 +31,23 @@ Public Class Form_InputValue
         End If
     End Sub
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
-        Dim RANGE1 As String = cmbo1.Text.Trim
+        Dim oper As String = cmbo1.Text.Trim
         Dim value1 As String = cmb1.Text.Trim
         ' cmbo1 is visible only once m_Vba holds a term (see RefreshCtl), so the first term is
         ' added without an operator.
         If cmbo1.Visible = True Then
-            If RANGE1 = "" Or value1 = "" Then
+            If oper = "" Or value1 = "" Then
                 MsgBox("运算符 和 对象不能为空！")
                 Exit Sub
             End If
-            If RANGE1 = "&" Then
-                m_Vba = m_Vba & " " & RANGE1 & " " & ulityRange.GenCmbTextRangeVBA(value1, True)
+            If oper = "&" Then
+                m_Vba = m_Vba & " " & oper & " " & ulityRange.GenCmbTextRangeVBA(value1, True)
             Else
                 ' Arithmetic operators wrap the operand in CDbl so cell text is added numerically
                 ' rather than concatenated; "&" joins values as text.
-                m_Vba = m_Vba & " " & RANGE1 & " CDbl(" & ulityRange.GenCmbTextRangeVBA(value1, True) & ") "
+                m_Vba = m_Vba & " " & oper & " CDbl(" & ulityRange.GenCmbTextRangeVBA(value1, True) & ") "
             End If
-            m_Code = m_Code & " " & RANGE1 & " " & value1
+            m_Code = m_Code & " " & oper & " " & value1
         Else
             If value1 = "" Then
                 MsgBox("对象不能为空！")
@@ -150,28 +150,28 @@ Public Class Form_InputValue
             Case "此单元格"
                 Exit Sub
             Case "指定单元格"
-                Dim targetRange0 As Excel.Range = Nothing
-                Dim MsgMessage0 As String = ""
-                OpExcel.Instance.GetExcelRange(targetRange0, MsgMessage0, Me, "请在Excel表格中选取单元格", "请在Excel表格中选取单元格")
-                If Not targetRange0 Is Nothing Then
-                    str = "指定单元格" & ulityRange.GenTargetRangeStr(targetRange0)
+                Dim targetRange As Excel.Range = Nothing
+                Dim errMsg As String = ""
+                OpExcel.Instance.GetExcelRange(targetRange, errMsg, Me, "请在Excel表格中选取单元格", "请在Excel表格中选取单元格")
+                If Not targetRange Is Nothing Then
+                    str = "指定单元格" & ulityRange.GenTargetRangeStr(targetRange)
                     ctl.Items.Add(str)
                     ctl.Text = str
                 Else
-                    MsgBox(MsgMessage0)
-                    GoTo Err
+                    MsgBox(errMsg)
+                    GoTo Abort
                 End If
             Case "指定单元格下方的首个空白单元格"
-                Dim targetRange0 As Excel.Range = Nothing
-                Dim MsgMessage0 As String = ""
-                OpExcel.Instance.GetExcelRange(targetRange0, MsgMessage0, Me, "请在Excel表格中选取单元格", "请在Excel表格中选取单元格")
-                If Not targetRange0 Is Nothing Then
-                    str = "指定单元格" & ulityRange.GenTargetRangeStr(targetRange0) & "下方的首个空白单元格"
+                Dim targetRange As Excel.Range = Nothing
+                Dim errMsg As String = ""
+                OpExcel.Instance.GetExcelRange(targetRange, errMsg, Me, "请在Excel表格中选取单元格", "请在Excel表格中选取单元格")
+                If Not targetRange Is Nothing Then
+                    str = "指定单元格" & ulityRange.GenTargetRangeStr(targetRange) & "下方的首个空白单元格"
                     ctl.Items.Add(str)
                     ctl.Text = str
                 Else
-                    MsgBox(MsgMessage0)
-                    GoTo Err
+                    MsgBox(errMsg)
+                    GoTo Abort
                 End If
             Case Else
                 str = InputBox(inputStr & vbCrLf & vbCrLf & "请输入N的值（只能为数字）", "输入N的值", "1")
@@ -181,12 +181,12 @@ Public Class Form_InputValue
                     ctl.Items.Add(inputStr.Replace("N", str))
                     ctl.Text = inputStr.Replace("N", str)
                 Else
-                    GoTo Err
+                    GoTo Abort
                 End If
         End Select
         Exit Sub
 ' Shared reset for a cancelled pick or a non-numeric N: the combo goes back to blank.
-Err:
+Abort:
         If ctl.Items.Contains("") = False Then
             ctl.Items.Add("")
         End If

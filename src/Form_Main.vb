@@ -304,8 +304,8 @@ Public Class Form_Main
     Private Sub lkhelp_LinkClicked(sender As System.Object, e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lkhelp.LinkClicked
         On Error Resume Next
 
-        Dim CurModuleFullPath As String = System.IO.Path.Combine(System.AppDomain.CurrentDomain.BaseDirectory(), "Help\Help.html")
-        System.Diagnostics.Process.Start(CurModuleFullPath)
+        Dim helpFullPath As String = System.IO.Path.Combine(System.AppDomain.CurrentDomain.BaseDirectory(), "Help\Help.html")
+        System.Diagnostics.Process.Start(helpFullPath)
 
     End Sub
 

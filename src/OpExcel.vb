@@ -94,10 +94,10 @@ Public Class OpExcel
         End If
 
         ' Error handling switches here so a failed assignment to r returns False rather than True.
-        On Error GoTo L0
+        On Error GoTo error_proc
         r = temp_r
         Return True
-L0:
+error_proc:
         Return False
     End Function
     ''' <summary>

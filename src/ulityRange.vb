@@ -95,13 +95,13 @@ Public Class ulityRange
         If Not s.Substring(0, 1) = "[" Then
             Return ""
         End If
-        Dim lastRightBlankIndex As Integer = s.LastIndexOf("]")
+        Dim lastRightBracketIndex As Integer = s.LastIndexOf("]")
         Dim lastExclaIndex As Integer = s.LastIndexOf("!")
-        If lastRightBlankIndex = -1 Or lastExclaIndex = -1 Then
+        If lastRightBracketIndex = -1 Or lastExclaIndex = -1 Then
             Return ""
         Else
-            Dim bookName As String = s.Substring(1, lastRightBlankIndex - 1)
-            Dim sheetName As String = s.Substring(lastRightBlankIndex + 1, lastExclaIndex - lastRightBlankIndex - 1)
+            Dim bookName As String = s.Substring(1, lastRightBracketIndex - 1)
+            Dim sheetName As String = s.Substring(lastRightBracketIndex + 1, lastExclaIndex - lastRightBracketIndex - 1)
             Dim rgAddr As String = s.Substring(lastExclaIndex + 1).Replace("$", "")
             Return "Workbooks(""" & bookName & """).Worksheets(""" & sheetName & """).Range(""" & rgAddr & """)"
         End If
@@ -113,12 +113,12 @@ Public Class ulityRange
         If Not s.Substring(0, 1) = "[" Then
             Return ""
         End If
-        Dim lastRightBlankIndex As Integer = s.LastIndexOf("]")
-        If lastRightBlankIndex = -1 Then
+        Dim lastRightBracketIndex As Integer = s.LastIndexOf("]")
+        If lastRightBracketIndex = -1 Then
             Return ""
         Else
-            Dim bookName As String = s.Substring(1, lastRightBlankIndex - 1)
-            Dim sheetName As String = s.Substring(lastRightBlankIndex + 1)
+            Dim bookName As String = s.Substring(1, lastRightBracketIndex - 1)
+            Dim sheetName As String = s.Substring(lastRightBracketIndex + 1)
             Return "Workbooks(""" & bookName & """).Worksheets(""" & sheetName & """)"
         End If
     End Function
@@ -156,7 +156,7 @@ Public Class ulityRange
                 Case 2
                     '指定表格的最后一个空白行
                     targetSheet = System.Text.RegularExpressions.Regex.Match(s, regxs(i)).Groups(2).Value
-                    rlt = "GetSheetLastBlackRow(" & GenTargetSheetVba(targetSheet) & ")"
+                    rlt = "GetSheetLastBlankRow(" & GenTargetSheetVba(targetSheet) & ")"
                 Case 3
                     '指定第几行
                     cellRange = System.Text.RegularExpressions.Regex.Match(s, regxs(i)).Groups(2).Value
@@ -180,7 +180,7 @@ Public Class ulityRange
     Public Shared Function IxdetoFuns() As String
         Dim rlt As String = ""
         ' When no blank is found, both downward searches return r's top-left cell.
-        ' GetSheetLastBlackRow returns the row under UsedRange: a used range of B3:D10 gives row
+        ' GetSheetLastBlankRow returns the row under UsedRange: a used range of B3:D10 gives row
         ' 11.
         rlt = "Function GetFirstDownBlankCell(ByVal r As Range) As Range
         '指定单元格下方首个空白单元格
@@ -218,12 +218,12 @@ Public Class ulityRange
         End If
         Set GetFirstDownBlankRow = rlt
     End Function
-    Function GetSheetLastBlackRow(ByVal ws As Worksheet) As Range
+    Function GetSheetLastBlankRow(ByVal ws As Worksheet) As Range
         '指定表格的最后一个空白行
         'On Error Resume Next
         Dim rlt As Range
         Set rlt = ws.UsedRange.Cells(ws.UsedRange.Rows.Count, 1).Offset(1, 0).EntireRow
-        Set GetSheetLastBlackRow = rlt
+        Set GetSheetLastBlankRow = rlt
     End Function
 "
         Return rlt

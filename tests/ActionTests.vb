@@ -43,7 +43,7 @@ Public Class ActionTests
         Assert.Equal("复制此单元格所在行到指定行[Book1.xlsx]Sheet1!5:5", copyTo.Text)
 
         Dim cutTo As ListViewItem = AddAction(pick(5, "指定表格的最后一个空白行", "B5"))
-        Assert.Equal("CurRange.EntireRow.Cut GetSheetLastBlackRow(Workbooks(""Book1.xlsx"").Worksheets(""Sheet1""))", cutTo.Name)
+        Assert.Equal("CurRange.EntireRow.Cut GetSheetLastBlankRow(Workbooks(""Book1.xlsx"").Worksheets(""Sheet1""))", cutTo.Name)
         Assert.Equal("剪切此单元格所在行到指定表格[Book1.xlsx]Sheet1的最后一个空白行", cutTo.Text)
 
         Dim blank As ListViewItem = AddAction(pick(4, "指定单元格下方的首个空白行", "A2"))

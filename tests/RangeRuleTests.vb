@@ -17,7 +17,7 @@ Public Class RangeRuleTests
     Public Sub RowTextBecomesTheVbaOfThatRow()
         Assert.Equal("GetFirstDownBlankCell(Workbooks(""B.xlsx"").Worksheets(""S"").Range(""A1"")).EntireRow ", ulityRange.GenCmbTextRowVBA("指定单元格[B.xlsx]S!A1下方的首个空白单元格所在行"))
         Assert.Equal("GetFirstDownBlankRow(Workbooks(""B.xlsx"").Worksheets(""S"").Range(""A1""))", ulityRange.GenCmbTextRowVBA("指定单元格[B.xlsx]S!A1下方的首个空白行"))
-        Assert.Equal("GetSheetLastBlackRow(Workbooks(""B.xlsx"").Worksheets(""S""))", ulityRange.GenCmbTextRowVBA("指定表格[B.xlsx]S的最后一个空白行"))
+        Assert.Equal("GetSheetLastBlankRow(Workbooks(""B.xlsx"").Worksheets(""S""))", ulityRange.GenCmbTextRowVBA("指定表格[B.xlsx]S的最后一个空白行"))
         Assert.Equal("Workbooks(""B.xlsx"").Worksheets(""S"").Range(""5:5"")", ulityRange.GenCmbTextRowVBA("指定行[B.xlsx]S!5:5"))
         Assert.Equal("Rows(3)", ulityRange.GenCmbTextRowVBA("Rows(3)"))
     End Sub
