@@ -237,7 +237,7 @@ Public Class Form_Action
     ''' <param name="e"></param>
     ''' <remarks></remarks>
     Private Sub ComboBox_KeyPress_OnlyNum(sender As Object, e As KeyPressEventArgs)
-        If Not Char.IsDigit(e.KeyChar) And Not e.KeyChar = Chr(8) And Not e.KeyChar = "-" And Not e.KeyChar = "." Then
+        If Not Char.IsDigit(e.KeyChar) And Not e.KeyChar = ControlChars.Back And Not e.KeyChar = "-" And Not e.KeyChar = "." Then
             e.Handled = True
         End If
     End Sub

@@ -34,7 +34,7 @@ Public Class Form_Action2
 
     '组合框可输入数值，只有0-9有效
     Private Sub ComboBox_KeyPress_OnlyNum(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        If Not Char.IsDigit(e.KeyChar) And Not e.KeyChar = ChrW(8) And Not e.KeyChar = "-" And Not e.KeyChar = "." Then
+        If Not Char.IsDigit(e.KeyChar) And Not e.KeyChar = ControlChars.Back And Not e.KeyChar = "-" And Not e.KeyChar = "." Then
             e.Handled = True
         End If
     End Sub

@@ -121,9 +121,9 @@ Public Class Form_InputValue
 
     Private Sub cmb1_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles cmb1.KeyPress
         If m_OnlyNum_Str_ALL = 1 Then
-            ' In number mode only digits, backspace (Chr(8)), "-" and "." are accepted from the
+            ' In number mode only digits, backspace, "-" and "." are accepted from the
             ' keyboard.
-            If (Char.IsDigit(e.KeyChar) = False) And (Not e.KeyChar = Chr(8)) And (Not e.KeyChar = "-") And (Not e.KeyChar = ".") Then
+            If (Char.IsDigit(e.KeyChar) = False) And (Not e.KeyChar = ControlChars.Back) And (Not e.KeyChar = "-") And (Not e.KeyChar = ".") Then
                 e.Handled = True
             End If
         End If

@@ -5,7 +5,7 @@ Public Class ucMulCal
     Public Event ChSelected(ByVal sender As Object, ByVal e As System.EventArgs)
 
     Private Sub tbudf1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles tbudf1.KeyPress
-        If e.KeyChar = ChrW(8) Then
+        If e.KeyChar = ControlChars.Back Then
             m_value = ""
             tbudf1.Text = ""
         Else
@@ -19,9 +19,9 @@ Public Class ucMulCal
     End Sub
 
     Private Sub ucMulCal_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
-        ' Keeps the 22-pixel button 5 pixels in from the field's right edge; a 178-wide field puts
-        ' it at x=151.
-        tbudfBtn1.Location = New Point(tbudf1.Width - 22 - 5, 1)
+        ' Keeps the button (22 pixels wide) 5 pixels in from the field's right edge; a 178-wide
+        ' field puts it at x=151.
+        tbudfBtn1.Location = New Point(tbudf1.Width - tbudfBtn1.Width - 5, 1)
 
     End Sub
 
