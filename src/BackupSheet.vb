@@ -65,7 +65,7 @@ Module BackupSheet
 
         Dim sheet_index As Long
         Dim CurWs As Excel.Worksheet
-        Dim i As Object
+        Dim i As Long
         Dim bSettingSaved As Boolean = False
 
         ' Cleared first so a failed store does not leave undo_proc pointing at an older target.

@@ -165,16 +165,12 @@ Public Class Form_Main
         Else
             cmCond.Show(Cursor.Position.X, Cursor.Position.Y)
         End If
-        
-
-        Return
 
     End Sub
 
     Private Sub ListView2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView2.Click
         If ListView2.SelectedItems.Count = 1 Then
-            ' The literal "add" must stay equal to ItemAddKey.
-            If ListView2.SelectedItems(0).Name = "add" Then
+            If ListView2.SelectedItems(0).Name = ItemAddKey Then
                 Dim form As New Form_Action
                 If form.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                     Dim vba As String = form.m_Vba
@@ -194,15 +190,12 @@ Public Class Form_Main
             cmAction.Show(Cursor.Position.X, Cursor.Position.Y)
         End If
 
-
-        Return
-
     End Sub
 
     Private Sub ListView3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView3.Click
 
         If ListView3.SelectedItems.Count = 1 Then
-            If ListView3.SelectedItems(0).Name = "add" Then
+            If ListView3.SelectedItems(0).Name = ItemAddKey Then
                 Dim form As New Form_Action
                 If form.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
                     Dim vba As String = form.m_Vba
@@ -290,9 +283,6 @@ Public Class Form_Main
         If ExecBas.ExecMacroFun(CurModuleFullPath, "IxdetoMain", "Ixdeto_Main") = 0 Then
             MsgBox("运行完成！")
         End If
-
-
-        Return
 
     End Sub
 
